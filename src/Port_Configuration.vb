@@ -59,21 +59,21 @@ Public Class Port_Configuration
     Private Sub btn_ports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ports.Click
         'if the serial port is currently closed
         If Not HyperTerminal_CM_.sp1.IsOpen Then
-            'Set the serial port to the user chosen options
-            'set the port name
-            HyperTerminal_CM_.sp1.PortName = cb_ports.SelectedItem
-            'set the baudrate
-            HyperTerminal_CM_.sp1.BaudRate = cb_baud.SelectedItem
-            'set the stopbits
-            HyperTerminal_CM_.sp1.StopBits = cb_stop.SelectedIndex + 1
-            'set the parity
-            HyperTerminal_CM_.sp1.Parity = cb_parity.SelectedIndex
-            'set the data bits
-            HyperTerminal_CM_.sp1.DataBits = cb_data.SelectedItem
-            'set the handshake data
-            HyperTerminal_CM_.sp1.Handshake = cb_hands.SelectedIndex
-            'start a try statement that tries to open the serial port
+            'start a try statement that tries to set up and open the serial port
             Try
+                'Set the serial port to the user chosen options
+                'set the port name
+                HyperTerminal_CM_.sp1.PortName = cb_ports.SelectedItem
+                'set the baudrate
+                HyperTerminal_CM_.sp1.BaudRate = cb_baud.SelectedItem
+                'set the stopbits
+                HyperTerminal_CM_.sp1.StopBits = cb_stop.SelectedIndex + 1
+                'set the parity
+                HyperTerminal_CM_.sp1.Parity = cb_parity.SelectedIndex
+                'set the data bits
+                HyperTerminal_CM_.sp1.DataBits = cb_data.SelectedItem
+                'set the handshake data
+                HyperTerminal_CM_.sp1.Handshake = cb_hands.SelectedIndex
                 'open the serial port
                 HyperTerminal_CM_.sp1.Open()
                 'once the com port is opened set the comopen boolean on the main form accordingly

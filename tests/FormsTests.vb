@@ -161,13 +161,21 @@ Public Class FormsTests
                                                End Sub
                        closer.Start()
                        dialog.btn_ports.PerformClick()
-                       closer.Stop()
 
                        Assert.NotNull(shown)
                        Assert.False(main.sp1.IsOpen)
                        Assert.False(main.comOpen)
                        Assert.True(dialog.btn_ports.Enabled)
                        Assert.False(dialog.btn_disc.Enabled)
+                       AssertDisconnected(main)
+
+                       ' A computer with no serial port leaves the list empty: Connect reports that too.
+                       shown = Nothing
+                       dialog.cb_ports.Items.Clear()
+                       dialog.btn_ports.PerformClick()
+                       closer.Stop()
+                       Assert.NotNull(shown)
+                       Assert.False(main.comOpen)
                        AssertDisconnected(main)
                    End Sub)
     End Sub
