@@ -48,13 +48,17 @@ Public Class FormsTests
         dialog.cb_ports.SelectedItem = StubPort
     End Sub
 
+    ' The status bar's setting labels, in their order on the bar.
+    Private Shared Function SettingTexts(main As HyperTerminal_CM_) As String()
+        Return {main.ToolStripStatusLabel2.Text, main.ToolStripStatusLabel5.Text, main.ToolStripStatusLabel7.Text,
+                main.ToolStripStatusLabel9.Text, main.ToolStripStatusLabel11.Text, main.ToolStripStatusLabel14.Text}
+    End Function
+
     Private Shared Sub AssertDisconnected(main As HyperTerminal_CM_)
         Assert.Equal("Disconnected", main.ToolStripStatusLabel1.Text)
         Assert.Equal(Color.FromArgb(255, 0, 0), main.ToolStripStatusLabel1.ForeColor)
         Assert.NotNull(main.ToolStripStatusLabel1.Image)
-        Assert.Equal({"BaudRate: []", "Data Bits: []", "Parity: []", "Port: []", "Stop Bits: []", "Flow Control: []"},
-                     {main.ToolStripStatusLabel2.Text, main.ToolStripStatusLabel5.Text, main.ToolStripStatusLabel7.Text,
-                      main.ToolStripStatusLabel9.Text, main.ToolStripStatusLabel11.Text, main.ToolStripStatusLabel14.Text})
+        Assert.Equal({"BaudRate: []", "Data Bits: []", "Parity: []", "Port: []", "Stop Bits: []", "Flow Control: []"}, SettingTexts(main))
     End Sub
 
     <Fact>
@@ -106,8 +110,7 @@ Public Class FormsTests
                        Assert.Equal("Connected", main.ToolStripStatusLabel1.Text)
                        Assert.Equal(Color.FromArgb(0, 192, 0), main.ToolStripStatusLabel1.ForeColor)
                        Assert.Equal({"BaudRate: [19200]", "Data Bits: [7]", "Parity: [Even]", "Port: [" & StubPort & "]", "Stop Bits: [Two]", "Flow Control: [RequestToSend]"},
-                                    {main.ToolStripStatusLabel2.Text, main.ToolStripStatusLabel5.Text, main.ToolStripStatusLabel7.Text,
-                                     main.ToolStripStatusLabel9.Text, main.ToolStripStatusLabel11.Text, main.ToolStripStatusLabel14.Text})
+                                    SettingTexts(main))
 
                        ' The device itself reports the baud rate, the stop bits and the flow control.
                        Dim stty = Process.Start(New ProcessStartInfo("stty", "-F " & StubPort & " -a") With {.UseShellExecute = False, .RedirectStandardOutput = True})
