@@ -108,7 +108,7 @@ Public Class Port_Configuration
         End If
     End Sub
     'function to close COM port
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_disc.Click
+    Private Sub btn_disc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_disc.Click
         'if COM port is open
         If HyperTerminal_CM_.sp1.IsOpen Then
             'start try statement that trys to close the COM port
